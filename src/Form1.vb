@@ -1,0 +1,120 @@
+Public Class Form1
+    Dim dat As New ArrayList
+    Dim a As String
+    Dim b As String
+    Dim c As String
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        TextBox1.Select(TextBox1.TextLength, 0)
+        For Each s As String In System.IO.File.ReadAllLines(Application.StartupPath & "\dat.txt")
+            ' Skips comment lines, blank lines and lines starting with a space.
+            If s.StartsWith("//") Or s = "" Or s.StartsWith(" ") Then
+                Continue For
+            Else
+                dat.Add(s)
+                Dim lv As New ListViewItem
+                ' Each kept line needs at least three tab-separated fields: hiragana, katakana,
+                ' reading.
+                lv.Text = Split(s, vbTab)(0)
+                lv.SubItems.Add(Split(s, vbTab)(1))
+                lv.SubItems.Add(Split(s, vbTab)(2))
+                Me.ListView1.Items.Add(lv)
+            End If
+        Next
+        rd()
+
+    End Sub
+    Sub rd()
+        Dim rnd As New Random
+        ' Picks an index from 1 to dat.Count - 1, so dat needs at least two rows and row 0 is
+        ' never asked.
+        Dim num As Integer = rnd.Next(1, dat.Count)
+        Dim n As String = dat(num)
+        If ListView1.SelectedItems.Count = 1 Then ListView1.SelectedItems(0).Selected = False
+        ' ListView rows were added in the same loop as dat, so num indexes the same entry in both.
+        ListView1.Items(num).Selected = True
+        a = Split(n, vbTab)(0)
+        b = Split(n, vbTab)(1)
+        c = Split(n, vbTab)(2)
+        If RadioButton1.Checked = True Then
+            Label1.Text = a
+        Else
+            Label1.Text = b
+        End If
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If TextBox1.Text = c Then
+            Me.Refresh()
+            Label2.Text = ""
+            rd()
+        ElseIf c.Contains("/") Then
+            If TextBox1.Text = Split(c, "/")(0) Then
+                Me.Refresh()
+                Label2.Text = ""
+                rd()
+            ElseIf TextBox1.Text = Split(c, "/")(1) Then
+                Me.Refresh()
+                Label2.Text = ""
+                rd()
+            Else
+                Label2.Text = "×"
+                Label2.ForeColor = Color.Red
+                Me.Refresh()
+
+            End If
+        Else
+            Label2.Text = "×"
+            Label2.ForeColor = Color.Red
+            Me.Refresh()
+
+        End If
+        TextBox1.Text = ""
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        MsgBox("                                  欢迎使用本程序" & vbCrLf & "===========================================" & vbCrLf & "本程序由SampleAuthor开发，bug反馈到author@mail.example，" & vbCrLf & _
+               "本软件将在http://updates.example更新————2015/7/19")
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ' 151 hides the table below the quiz; 355 shows it.
+        If Me.Height = 151 Then
+            Me.Height = 355
+        Else
+            Me.Height = 151
+        End If
+    End Sub
+
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
+        ' Setting Checked in the designer raises this before Load fills the list.
+        If ListView1.Items.Count > 0 Then
+            Me.Refresh()
+            Label2.Text = ""
+            rd()
+        End If
+    End Sub
+
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
+        If ListView1.Items.Count > 0 Then
+            Me.Refresh()
+            Label2.Text = ""
+            rd()
+        End If
+    End Sub
+
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+        Select Case TextBox1.Text
+            Case "?"
+                ' Depends on rd having selected a row.
+                TextBox1.Text = ListView1.SelectedItems(0).SubItems(2).Text
+                TextBox1.Select(TextBox1.TextLength, 0)
+            Case "1"
+                RadioButton1.Checked = True
+                TextBox1.Text = ""
+            Case "2"
+                RadioButton2.Checked = True
+                TextBox1.Text = ""
+        End Select
+        TextBox1.Select(TextBox1.TextLength, 0)
+    End Sub
+End Class
