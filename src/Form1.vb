@@ -25,9 +25,8 @@ Public Class Form1
     End Sub
     Sub rd()
         Dim rnd As New Random
-        ' Picks an index from 1 to dat.Count - 1, so dat needs at least two rows and row 0 is
-        ' never asked.
-        Dim num As Integer = rnd.Next(1, dat.Count)
+        ' Picks an index from 0 to dat.Count - 1, so every row can be asked.
+        Dim num As Integer = rnd.Next(0, dat.Count)
         Dim n As String = dat(num)
         If ListView1.SelectedItems.Count = 1 Then ListView1.SelectedItems(0).Selected = False
         ' ListView rows were added in the same loop as dat, so num indexes the same entry in both.
