@@ -28,7 +28,7 @@ Public Class Form1
         ' Picks an index from 0 to dat.Count - 1, so every row can be asked.
         Dim num As Integer = rnd.Next(0, dat.Count)
         Dim n As String = dat(num)
-        If ListView1.SelectedItems.Count = 1 Then ListView1.SelectedItems(0).Selected = False
+        ListView1.SelectedItems.Clear()
         ' ListView rows were added in the same loop as dat, so num indexes the same entry in both.
         ListView1.Items(num).Selected = True
         a = Split(n, vbTab)(0)
@@ -104,8 +104,7 @@ Public Class Form1
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         Select Case TextBox1.Text
             Case "?"
-                ' Depends on rd having selected a row.
-                TextBox1.Text = ListView1.SelectedItems(0).SubItems(2).Text
+                TextBox1.Text = c
                 TextBox1.Select(TextBox1.TextLength, 0)
             Case "1"
                 RadioButton1.Checked = True

@@ -87,8 +87,16 @@ Public Class Form1Tests
     <Fact>
     Public Sub QuestionMarkGivesTheReading()
         Using f = Opened()
+            Dim reading = Asked(f).SubItems(2).Text
             f.TextBox1.Text = "?"
-            Assert.Equal(Asked(f).SubItems(2).Text, f.TextBox1.Text)
+            Assert.Equal(reading, f.TextBox1.Text)
+            'A click on an empty part of the table, then on another row, leaves the question as it was.
+            f.ListView1.SelectedItems.Clear()
+            f.TextBox1.Text = "?"
+            Assert.Equal(reading, f.TextBox1.Text)
+            f.ListView1.Items.Cast(Of ListViewItem)().First(Function(lv) lv.SubItems(2).Text <> reading).Selected = True
+            f.TextBox1.Text = "?"
+            Assert.Equal(reading, f.TextBox1.Text)
         End Using
     End Sub
 
