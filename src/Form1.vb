@@ -1,8 +1,8 @@
 Public Class Form1
     Dim dat As New ArrayList
-    Dim a As String
-    Dim b As String
-    Dim c As String
+    Dim hiragana As String
+    Dim katakana As String
+    Dim reading As String
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TextBox1.Select(TextBox1.TextLength, 0)
         For Each s As String In System.IO.File.ReadAllLines(Application.StartupPath & "\dat.txt")
@@ -31,27 +31,27 @@ Public Class Form1
         ListView1.SelectedItems.Clear()
         ' ListView rows were added in the same loop as dat, so num indexes the same entry in both.
         ListView1.Items(num).Selected = True
-        a = Split(n, vbTab)(0)
-        b = Split(n, vbTab)(1)
-        c = Split(n, vbTab)(2)
+        hiragana = Split(n, vbTab)(0)
+        katakana = Split(n, vbTab)(1)
+        reading = Split(n, vbTab)(2)
         If RadioButton1.Checked = True Then
-            Label1.Text = a
+            Label1.Text = hiragana
         Else
-            Label1.Text = b
+            Label1.Text = katakana
         End If
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If TextBox1.Text = c Then
+        If TextBox1.Text = reading Then
             Me.Refresh()
             Label2.Text = ""
             rd()
-        ElseIf c.Contains("/") Then
-            If TextBox1.Text = Split(c, "/")(0) Then
+        ElseIf reading.Contains("/") Then
+            If TextBox1.Text = Split(reading, "/")(0) Then
                 Me.Refresh()
                 Label2.Text = ""
                 rd()
-            ElseIf TextBox1.Text = Split(c, "/")(1) Then
+            ElseIf TextBox1.Text = Split(reading, "/")(1) Then
                 Me.Refresh()
                 Label2.Text = ""
                 rd()
@@ -104,7 +104,7 @@ Public Class Form1
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         Select Case TextBox1.Text
             Case "?"
-                TextBox1.Text = c
+                TextBox1.Text = reading
                 TextBox1.Select(TextBox1.TextLength, 0)
             Case "1"
                 RadioButton1.Checked = True
