@@ -27,13 +27,13 @@ Public Class Form1
         Dim rnd As New Random
         ' Picks an index from 0 to dat.Count - 1, so every row can be asked.
         Dim num As Integer = rnd.Next(0, dat.Count)
-        Dim n As String = dat(num)
+        Dim line As String = dat(num)
         ListView1.SelectedItems.Clear()
         ' ListView rows were added in the same loop as dat, so num indexes the same entry in both.
         ListView1.Items(num).Selected = True
-        hiragana = Split(n, vbTab)(0)
-        katakana = Split(n, vbTab)(1)
-        reading = Split(n, vbTab)(2)
+        hiragana = Split(line, vbTab)(0)
+        katakana = Split(line, vbTab)(1)
+        reading = Split(line, vbTab)(2)
         If RadioButton1.Checked = True Then
             Label1.Text = hiragana
         Else
